@@ -34,7 +34,7 @@ Public Class DescargadorView2
         Logear("------------------------------------------")
         Logear("Iniciando Descargador")
 
-        Dim url As String = "https://servicios.example/Archivos/V1/ArchivosService.svc"
+        Dim url As String = My.Settings.DireccionServicioActualizador
 
 
         Dim idPaqueteDescarga As Integer

@@ -15,7 +15,7 @@ Public Class UtilidadesServiceClientProxy
         ' 655360 bytes is ten times the 65536-byte default. A reply larger than this fails instead
         ' of being read.
         Dim lBinding As New BasicHttpsBinding() With {.MaxReceivedMessageSize = 655360}
-        Dim lEndPoint As New EndpointAddress("https://service.example/HorizonUtilidadesService.svc")
+        Dim lEndPoint As New EndpointAddress(My.Settings.DireccionServicioUtilidades)
         Dim lClient As New HorizonUtilidadesServiceClient(lBinding, lEndPoint)
         Return lClient
     End Function

@@ -488,70 +488,6 @@ Namespace BackupStudioService2Reference
     
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="ObtenerPaqueteDescargasSolicitud", [Namespace]:="http://schemas.datacontract.org/2004/07/BackupStudio.Core.DataContracts.Solicit"& _ 
-        "ud.Paquetes.Descarga"),  _
-     System.SerializableAttribute()>  _
-    Partial Public Class ObtenerPaqueteDescargasSolicitud
-        Inherits Object
-        Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
-        
-        <System.NonSerializedAttribute()>  _
-        Private extensionDataField As System.Runtime.Serialization.ExtensionDataObject
-        
-        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
-        Private IDsField As System.Collections.Generic.List(Of Integer)
-        
-        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
-        Private TiposField As System.Collections.Generic.List(Of DraveTia.BackupStudioService2Reference.PaqueteDescarga.TipoPaquete)
-        
-        <Global.System.ComponentModel.BrowsableAttribute(false)>  _
-        Public Property ExtensionData() As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
-            Get
-                Return Me.extensionDataField
-            End Get
-            Set
-                Me.extensionDataField = value
-            End Set
-        End Property
-        
-        <System.Runtime.Serialization.DataMemberAttribute()>  _
-        Public Property IDs() As System.Collections.Generic.List(Of Integer)
-            Get
-                Return Me.IDsField
-            End Get
-            Set
-                If (Object.ReferenceEquals(Me.IDsField, value) <> true) Then
-                    Me.IDsField = value
-                    Me.RaisePropertyChanged("IDs")
-                End If
-            End Set
-        End Property
-        
-        <System.Runtime.Serialization.DataMemberAttribute()>  _
-        Public Property Tipos() As System.Collections.Generic.List(Of DraveTia.BackupStudioService2Reference.PaqueteDescarga.TipoPaquete)
-            Get
-                Return Me.TiposField
-            End Get
-            Set
-                If (Object.ReferenceEquals(Me.TiposField, value) <> true) Then
-                    Me.TiposField = value
-                    Me.RaisePropertyChanged("Tipos")
-                End If
-            End Set
-        End Property
-        
-        Public Event PropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
-        
-        Protected Sub RaisePropertyChanged(ByVal propertyName As String)
-            Dim propertyChanged As System.ComponentModel.PropertyChangedEventHandler = Me.PropertyChangedEvent
-            If (Not (propertyChanged) Is Nothing) Then
-                propertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(propertyName))
-            End If
-        End Sub
-    End Class
-    
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Runtime.Serialization.DataContractAttribute(Name:="ObtenerPaqueteDescargasRespuesta", [Namespace]:="http://schemas.datacontract.org/2004/07/BackupStudio.Core.DataContracts.Respues"& _ 
         "ta.Paquetes.Descarga"),  _
      System.SerializableAttribute()>  _
@@ -581,54 +517,6 @@ Namespace BackupStudioService2Reference
                 If (Object.ReferenceEquals(Me.PaqueteDescargasField, value) <> true) Then
                     Me.PaqueteDescargasField = value
                     Me.RaisePropertyChanged("PaqueteDescargas")
-                End If
-            End Set
-        End Property
-        
-        Public Event PropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
-        
-        Protected Sub RaisePropertyChanged(ByVal propertyName As String)
-            Dim propertyChanged As System.ComponentModel.PropertyChangedEventHandler = Me.PropertyChangedEvent
-            If (Not (propertyChanged) Is Nothing) Then
-                propertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(propertyName))
-            End If
-        End Sub
-    End Class
-    
-    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="ObtenerPaqueteDescargaArchivosSolicitud", [Namespace]:="http://schemas.datacontract.org/2004/07/BackupStudio.Core.DataContracts.Solic"& _ 
-        "itud.Paquetes.Descarga.Archivos"),  _
-     System.SerializableAttribute()>  _
-    Partial Public Class ObtenerPaqueteDescargaArchivosSolicitud
-        Inherits Object
-        Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
-        
-        <System.NonSerializedAttribute()>  _
-        Private extensionDataField As System.Runtime.Serialization.ExtensionDataObject
-        
-        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
-        Private IDPaqueteDescargasField As System.Collections.Generic.List(Of Integer)
-        
-        <Global.System.ComponentModel.BrowsableAttribute(false)>  _
-        Public Property ExtensionData() As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
-            Get
-                Return Me.extensionDataField
-            End Get
-            Set
-                Me.extensionDataField = value
-            End Set
-        End Property
-        
-        <System.Runtime.Serialization.DataMemberAttribute()>  _
-        Public Property IDPaqueteDescargas() As System.Collections.Generic.List(Of Integer)
-            Get
-                Return Me.IDPaqueteDescargasField
-            End Get
-            Set
-                If (Object.ReferenceEquals(Me.IDPaqueteDescargasField, value) <> true) Then
-                    Me.IDPaqueteDescargasField = value
-                    Me.RaisePropertyChanged("IDPaqueteDescargas")
                 End If
             End Set
         End Property

@@ -777,6 +777,153 @@ Namespace BackupStudioService2Reference
         End Property
     End Class
     
+    <System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://schemas.datacontract.org/2004/07/PelmeRia.PCL.Archivos.V1", Name:="ObtenerPaqueteDescargasSolicitud")>  _
+    Public Class ObtenerPaqueteDescargasSolicitud
+        Inherits DraveTia.BackupStudioService2Reference.SolicitudServicio
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private IDsField As System.Collections.Generic.List(Of Integer)
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private TiposField As System.Collections.Generic.List(Of DraveTia.BackupStudioService2Reference.PaqueteDescarga.TipoPaquete)
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property IDs() As System.Collections.Generic.List(Of Integer)
+            Get
+                Return Me.IDsField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.IDsField, value) <> true) Then
+                    Me.IDsField = value
+                    Me.RaisePropertyChanged("IDs")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property Tipos() As System.Collections.Generic.List(Of DraveTia.BackupStudioService2Reference.PaqueteDescarga.TipoPaquete)
+            Get
+                Return Me.TiposField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.TiposField, value) <> true) Then
+                    Me.TiposField = value
+                    Me.RaisePropertyChanged("Tipos")
+                End If
+            End Set
+        End Property
+    End Class
+    
+    <System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://schemas.datacontract.org/2004/07/PelmeRia.PCL.Archivos.V1", Name:="ObtenerPaqueteDescargaArchivosSolicitud")>  _
+    Public Class ObtenerPaqueteDescargaArchivosSolicitud
+        Inherits DraveTia.BackupStudioService2Reference.SolicitudServicio
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private IDPaqueteDescargasField As System.Collections.Generic.List(Of Integer)
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property IDPaqueteDescargas() As System.Collections.Generic.List(Of Integer)
+            Get
+                Return Me.IDPaqueteDescargasField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.IDPaqueteDescargasField, value) <> true) Then
+                    Me.IDPaqueteDescargasField = value
+                    Me.RaisePropertyChanged("IDPaqueteDescargas")
+                End If
+            End Set
+        End Property
+    End Class
+    
+    <System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://schemas.datacontract.org/2004/07/PelmeRia.PCL.Compartido.V1", Name:="SolicitudServicio"),  _
+     System.Runtime.Serialization.KnownTypeAttribute(GetType(DraveTia.BackupStudioService2Reference.GuardarPaqueteDescargaArchivoSolicitud)),  _
+     System.Runtime.Serialization.KnownTypeAttribute(GetType(DraveTia.BackupStudioService2Reference.ObtenerParteArchivosSolicitud)),  _
+     System.Runtime.Serialization.KnownTypeAttribute(GetType(DraveTia.BackupStudioService2Reference.GuardarParteArchivoSolicitud)),  _
+     System.Runtime.Serialization.KnownTypeAttribute(GetType(DraveTia.BackupStudioService2Reference.ObtenerArchivosSolicitud)),  _
+     System.Runtime.Serialization.KnownTypeAttribute(GetType(DraveTia.BackupStudioService2Reference.GuardarArchivoSolicitud)),  _
+     System.Runtime.Serialization.KnownTypeAttribute(GetType(DraveTia.BackupStudioService2Reference.BorrarArchivoSolicitud)),  _
+     System.Runtime.Serialization.KnownTypeAttribute(GetType(DraveTia.BackupStudioService2Reference.ObtenerCambioBDsSolicitud)),  _
+     System.Runtime.Serialization.KnownTypeAttribute(GetType(DraveTia.BackupStudioService2Reference.GuardarCambioBDSolicitud)),  _
+     System.Runtime.Serialization.KnownTypeAttribute(GetType(DraveTia.BackupStudioService2Reference.ObtenerPaqueteDescargasSolicitud)),  _
+     System.Runtime.Serialization.KnownTypeAttribute(GetType(DraveTia.BackupStudioService2Reference.GuardarPaqueteDescargaSolicitud)),  _
+     System.Runtime.Serialization.KnownTypeAttribute(GetType(DraveTia.BackupStudioService2Reference.ObtenerPaqueteDescargaArchivosSolicitud))>  _
+    Public Class SolicitudServicio
+        Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
+        
+        <System.NonSerializedAttribute()>  _
+        Private extensionDataField As System.Runtime.Serialization.ExtensionDataObject
+        
+        <Global.System.ComponentModel.BrowsableAttribute(false)>  _
+        Public Property ExtensionData() As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+            Get
+                Return Me.extensionDataField
+            End Get
+            Set
+                Me.extensionDataField = value
+            End Set
+        End Property
+        
+        Public Event PropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
+        
+        Protected Sub RaisePropertyChanged(ByVal propertyName As String)
+            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(propertyName))
+        End Sub
+    End Class
+    
+    <System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://schemas.datacontract.org/2004/07/PelmeRia.PCL.Archivos.V1", Name:="GuardarArchivoSolicitud")>  _
+    Public Class GuardarArchivoSolicitud
+        Inherits DraveTia.BackupStudioService2Reference.SolicitudServicio
+        
+    End Class
+    
+    <System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://schemas.datacontract.org/2004/07/PelmeRia.PCL.Archivos.V1", Name:="BorrarArchivoSolicitud")>  _
+    Public Class BorrarArchivoSolicitud
+        Inherits DraveTia.BackupStudioService2Reference.SolicitudServicio
+        
+    End Class
+    
+    <System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://schemas.datacontract.org/2004/07/PelmeRia.PCL.Archivos.V1", Name:="ObtenerCambioBDsSolicitud")>  _
+    Public Class ObtenerCambioBDsSolicitud
+        Inherits DraveTia.BackupStudioService2Reference.SolicitudServicio
+        
+    End Class
+    
+    <System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://schemas.datacontract.org/2004/07/PelmeRia.PCL.Archivos.V1", Name:="GuardarCambioBDSolicitud")>  _
+    Public Class GuardarCambioBDSolicitud
+        Inherits DraveTia.BackupStudioService2Reference.SolicitudServicio
+        
+    End Class
+    
+    <System.SerializableAttribute(),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://schemas.datacontract.org/2004/07/PelmeRia.PCL.Archivos.V1", Name:="GuardarPaqueteDescargaSolicitud")>  _
+    Public Class GuardarPaqueteDescargaSolicitud
+        Inherits DraveTia.BackupStudioService2Reference.SolicitudServicio
+        
+    End Class
+    
     ''' <summary>
     ''' This is the base of every response and declares no data members of its own. Each KnownType
     ''' entry lets that response type be read where RespuestaServicio is the declared type. Dropping
