@@ -31,6 +31,10 @@ Public Class DescargadorView2
 
     End Sub
     Private Sub Iniciar()
+        ' Under Mono, System.Net resumes its own awaits on the UI thread's context while this
+        ' thread waits for a service reply, and the call never returns: the calls run without one.
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        System.Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
         Logear("------------------------------------------")
         Logear("Iniciando Descargador")
 
