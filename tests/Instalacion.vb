@@ -106,7 +106,7 @@ Public Module Instalacion
     ''' Clicks a button of the message box that the program shows, once it is there.
     ''' </summary>
     Public Sub Pulsar(boton As String)
-        Process.Start("xdotool", $"search --sync --name ""^{boton}$"" mousemove --window %1 10 10 click 1").WaitForExit()
+        Process.Start("xdotool", $"search --sync --onlyvisible --name ""^{boton}$"" mousemove --window %1 10 10 click 1").WaitForExit()
     End Sub
 
     Public Sub Terminar(proceso As Process)
