@@ -1,11 +1,17 @@
-' Stand-in for the outside server that DraveTia talks to, for this machine only: the
-' ArchivosService over plain HTTP. It serves the files of a folder named on its command line:
-'   mono Servicios.exe CARPETA [PUERTO_ARCHIVOS]
+' Stand-in for the two outside servers that DraveTia talks to, for this machine only: the
+' ArchivosService over plain HTTP and the HorizonUtilidadesService over HTTPS. It serves a folder
+' named on its command line:
+'   mono Servicios.exe CARPETA [PUERTO_ARCHIVOS] [PUERTO_UTILIDADES]
 ' Each subfolder <ID>-<TipoPaquete member name> of CARPETA is a download package, and its files
-' are the package's files. It prints its address and runs until ended.
+' are the package's files. The data files tipos_documentos.txt, contribuyentes.txt and
+' horizonapp.txt hold one record a line, fields separated by "|". It prints its addresses and
+' runs until ended. HTTPS needs the certificate that certificados.sh makes for PUERTO_UTILIDADES.
 Imports System.IO
 Imports System.ServiceModel
+Imports System.ServiceModel.Channels
+Imports System.Text
 Imports DraveTia.BackupStudioService2Reference
+Imports DraveTia.HorizonUtilidadesServiceReference
 
 ''' <summary>
 ''' The four operations DescargadorView2 calls, with the Action and ReplyAction of IArchivosService.
@@ -131,17 +137,123 @@ Public Class ArchivosServiceStandIn
     End Function
 End Class
 
+''' <summary>
+''' The seven operations of IHorizonUtilidadesService, with its Action and ReplyAction.
+''' </summary>
+<ServiceContract(Name:="IHorizonUtilidadesService")>
+Public Interface IHorizonUtilidadesServiceStandIn
+    <OperationContract(Action:="http://tempuri.org/IHorizonUtilidadesService/DescargarTiposDocumentos", ReplyAction:="http://tempuri.org/IHorizonUtilidadesService/DescargarTiposDocumentosResponse")>
+    Function DescargarTiposDocumentos() As RRHHTipoDocumento()
+
+    <OperationContract(Action:="http://tempuri.org/IHorizonUtilidadesService/DescargarContribuyenteRUCs", ReplyAction:="http://tempuri.org/IHorizonUtilidadesService/DescargarContribuyenteRUCsResponse")>
+    Function DescargarContribuyenteRUCs() As ContribuyenteRUC()
+
+    <OperationContract(Action:="http://tempuri.org/IHorizonUtilidadesService/ObtenerContribuyenteRUC", ReplyAction:="http://tempuri.org/IHorizonUtilidadesService/ObtenerContribuyenteRUCResponse")>
+    Function ObtenerContribuyenteRUC(pRUC As Integer) As ContribuyenteRUC
+
+    <OperationContract(Action:="http://tempuri.org/IHorizonUtilidadesService/ObtenerLinkPaginaHorizonApp", ReplyAction:="http://tempuri.org/IHorizonUtilidadesService/ObtenerLinkPaginaHorizonAppResponse")>
+    Function ObtenerLinkPaginaHorizonApp(pVersion As String) As String
+
+    <OperationContract(Action:="http://tempuri.org/IHorizonUtilidadesService/ObtenerLinkDescargaHorizonApp", ReplyAction:="http://tempuri.org/IHorizonUtilidadesService/ObtenerLinkDescargaHorizonAppResponse")>
+    Function ObtenerLinkDescargaHorizonApp(pVersion As String) As String
+
+    <OperationContract(Action:="http://tempuri.org/IHorizonUtilidadesService/Test", ReplyAction:="http://tempuri.org/IHorizonUtilidadesService/TestResponse")>
+    Sub Test()
+
+    <OperationContract(Action:="http://tempuri.org/IHorizonUtilidadesService/ObtenerDireccionServicioActualizador", ReplyAction:="http://tempuri.org/IHorizonUtilidadesService/ObtenerDireccionServicioActualizadorResponse")>
+    Function ObtenerDireccionServicioActualizador() As String
+End Interface
+
+Public Class HorizonUtilidadesServiceStandIn
+    Implements IHorizonUtilidadesServiceStandIn
+
+    Private Shared Function Leer(archivo As String) As IEnumerable(Of String())
+        Return From linea In File.ReadAllLines(Path.Combine(Programa.Carpeta, archivo))
+               Where linea <> ""
+               Select linea.Split("|"c)
+    End Function
+
+    ''' <summary>
+    ''' Prints the call with its headers decoded from Base64. A call without Empresa or Login gets
+    ''' a fault.
+    ''' </summary>
+    Private Shared Sub Recibir(operacion As String)
+        Dim encabezados = CType(OperationContext.Current.IncomingMessageProperties(HttpRequestMessageProperty.Name), HttpRequestMessageProperty).Headers
+        Dim decodificar = Function(nombre As String) If(encabezados(nombre) Is Nothing, Nothing, Encoding.UTF8.GetString(Convert.FromBase64String(encabezados(nombre))))
+        Dim empresa = decodificar("Empresa")
+        Dim login = decodificar("Login")
+        Console.WriteLine($"{operacion}: Version={encabezados("Version")} Empresa={empresa} Login={login}")
+        If empresa Is Nothing OrElse login Is Nothing Then
+            Throw New FaultException("Faltan los encabezados Empresa y Login")
+        End If
+    End Sub
+
+    Private Shared Function Contribuyentes() As IEnumerable(Of ContribuyenteRUC)
+        Return From campos In Leer("contribuyentes.txt")
+               Select New ContribuyenteRUC With {.Ruc = CInt(campos(0)), .Digitoverificador = CInt(campos(1)), .Nombrecompleto = campos(2)}
+    End Function
+
+    ''' <summary>
+    ''' The field of horizonapp.txt (Version|Pagina|Descarga) for the version, or Nothing.
+    ''' </summary>
+    Private Shared Function LinkHorizonApp(pVersion As String, campo As Integer) As String
+        Return (From campos In Leer("horizonapp.txt") Where campos(0) = pVersion Select campos(campo)).FirstOrDefault
+    End Function
+
+    Public Function DescargarTiposDocumentos() As RRHHTipoDocumento() Implements IHorizonUtilidadesServiceStandIn.DescargarTiposDocumentos
+        Recibir("DescargarTiposDocumentos")
+        Return (From campos In Leer("tipos_documentos.txt")
+                Select New RRHHTipoDocumento With {.Titulo = campos(0), .Descripcion = campos(1), .Contenido = campos(2)}).ToArray
+    End Function
+
+    Public Function DescargarContribuyenteRUCs() As ContribuyenteRUC() Implements IHorizonUtilidadesServiceStandIn.DescargarContribuyenteRUCs
+        Recibir("DescargarContribuyenteRUCs")
+        Return Contribuyentes().ToArray
+    End Function
+
+    Public Function ObtenerContribuyenteRUC(pRUC As Integer) As ContribuyenteRUC Implements IHorizonUtilidadesServiceStandIn.ObtenerContribuyenteRUC
+        Recibir($"ObtenerContribuyenteRUC {pRUC}")
+        Return Contribuyentes().FirstOrDefault(Function(c) c.Ruc = pRUC)
+    End Function
+
+    Public Function ObtenerLinkPaginaHorizonApp(pVersion As String) As String Implements IHorizonUtilidadesServiceStandIn.ObtenerLinkPaginaHorizonApp
+        Recibir($"ObtenerLinkPaginaHorizonApp {pVersion}")
+        Return LinkHorizonApp(pVersion, 1)
+    End Function
+
+    Public Function ObtenerLinkDescargaHorizonApp(pVersion As String) As String Implements IHorizonUtilidadesServiceStandIn.ObtenerLinkDescargaHorizonApp
+        Recibir($"ObtenerLinkDescargaHorizonApp {pVersion}")
+        Return LinkHorizonApp(pVersion, 2)
+    End Function
+
+    Public Sub Test() Implements IHorizonUtilidadesServiceStandIn.Test
+        Recibir("Test")
+    End Sub
+
+    Public Function ObtenerDireccionServicioActualizador() As String Implements IHorizonUtilidadesServiceStandIn.ObtenerDireccionServicioActualizador
+        Recibir("ObtenerDireccionServicioActualizador")
+        Return Programa.DireccionArchivos
+    End Function
+End Class
+
 Module Programa
     Public Carpeta As String
+    Public DireccionArchivos As String
 
     Sub Main(args As String())
         Carpeta = Path.GetFullPath(args(0))
-        Dim direccionArchivos = $"http://localhost:{If(args.Length > 1, args(1), "8733")}/Archivos/V1/ArchivosService.svc"
+        DireccionArchivos = $"http://localhost:{If(args.Length > 1, args(1), "8733")}/Archivos/V1/ArchivosService.svc"
+        Dim direccionUtilidades = $"https://localhost:{If(args.Length > 2, args(2), "8734")}/HorizonUtilidadesService.svc"
 
         Dim archivos As New ServiceHost(GetType(ArchivosServiceStandIn))
-        archivos.AddServiceEndpoint(GetType(IArchivosServiceStandIn), New BasicHttpBinding() With {.MaxReceivedMessageSize = Integer.MaxValue}, direccionArchivos)
+        archivos.AddServiceEndpoint(GetType(IArchivosServiceStandIn), New BasicHttpBinding() With {.MaxReceivedMessageSize = Integer.MaxValue}, DireccionArchivos)
         archivos.Open()
-        Console.WriteLine(direccionArchivos)
+        Console.WriteLine(DireccionArchivos)
+
+        Dim utilidades As New ServiceHost(GetType(HorizonUtilidadesServiceStandIn))
+        utilidades.AddServiceEndpoint(GetType(IHorizonUtilidadesServiceStandIn), New BasicHttpsBinding(), direccionUtilidades)
+        utilidades.Open()
+        Console.WriteLine(direccionUtilidades)
 
         Threading.Thread.Sleep(Threading.Timeout.Infinite)
     End Sub

@@ -9,6 +9,7 @@ Public Class ServiciosStandIn
     Implements IDisposable
 
     Public Const DIRECCION_ARCHIVOS As String = "http://localhost:8733/Archivos/V1/ArchivosService.svc"
+    Public Const DIRECCION_UTILIDADES As String = "https://localhost:8734/HorizonUtilidadesService.svc"
     Public ReadOnly Carpeta As String = Instalacion.CarpetaTemporal()
     Private ReadOnly proceso As Process
 
@@ -18,9 +19,15 @@ Public Class ServiciosStandIn
             .UseShellExecute = False,
             .RedirectStandardOutput = True
         })
-        ' The address is printed once the service is open.
+        ' Each address is printed once its service is open.
+        proceso.StandardOutput.ReadLine()
         proceso.StandardOutput.ReadLine()
         Task.Run(Function() proceso.StandardOutput.ReadToEnd())
+
+        ' Mono reads application settings from the config of the entry assembly, which a test run
+        ' does not have: UtilidadesServiceClientProxy's address is set on My.Settings itself.
+        Dim settings = GetType(UtilidadesServiceClientProxy).Assembly.GetType("DraveTia.My.MySettings").GetProperty("Default").GetValue(Nothing)
+        CType(settings, Configuration.SettingsBase)("DireccionServicioUtilidades") = DIRECCION_UTILIDADES
     End Sub
 
     ''' <summary>

@@ -1,0 +1,17 @@
+#!/usr/bin/env bash
+# Makes a local CA and a certificate for localhost signed by it (openssl), trusts the CA for Mono
+# (cert-sync --user), and puts the certificate where Mono's HttpListener reads it for the port of
+# the HTTPS stand-in.
+#   bash stubs/certificados.sh [PORT]
+set -euo pipefail
+puerto=${1:-8734}
+cd "$(mktemp -d)"
+openssl req -x509 -newkey rsa:2048 -nodes -keyout ca.key -out ca.pem -days 365 -subj "/CN=DraveTia local CA"
+openssl req -newkey rsa:2048 -nodes -keyout localhost.key -out localhost.csr -subj "/CN=localhost"
+echo "subjectAltName=DNS:localhost" > extensiones
+openssl x509 -req -in localhost.csr -CA ca.pem -CAkey ca.key -CAcreateserial -days 365 \
+  -extfile extensiones -out localhost.pem
+cert-sync --user ca.pem
+mkdir -p ~/.config/.mono/httplistener
+openssl x509 -in localhost.pem -outform DER -out ~/.config/.mono/httplistener/"$puerto".cer
+openssl rsa -in localhost.key -outform PVK -pvk-none -out ~/.config/.mono/httplistener/"$puerto".pvk
