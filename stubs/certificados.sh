@@ -6,7 +6,7 @@
 set -euo pipefail
 puerto=${1:-8734}
 cd "$(mktemp -d)"
-openssl req -x509 -newkey rsa:2048 -nodes -keyout ca.key -out ca.pem -days 365 -subj "/CN=DraveTia local CA"
+openssl req -x509 -newkey rsa:2048 -nodes -keyout ca.key -out ca.pem -days 365 -subj "/CN=DraveTia local CA $(date +%s)"
 openssl req -newkey rsa:2048 -nodes -keyout localhost.key -out localhost.csr -subj "/CN=localhost"
 echo "subjectAltName=DNS:localhost" > extensiones
 openssl x509 -req -in localhost.csr -CA ca.pem -CAkey ca.key -CAcreateserial -days 365 \
