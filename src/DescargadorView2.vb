@@ -31,8 +31,9 @@ Public Class DescargadorView2
 
     End Sub
     Private Sub Iniciar()
-        ' Under Mono, System.Net resumes its own awaits on the UI thread's context while this
-        ' thread waits for a service reply, and the call never returns: the calls run without one.
+        ' Under Mono, System.Net resumes its own awaits on the UI thread's synchronization context
+        ' while this thread waits for the service's reply, and the call hangs: the service calls
+        ' below run without one.
         WindowsFormsSynchronizationContext.AutoInstall = False
         System.Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
         Logear("------------------------------------------")
