@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Makes a local CA and a certificate for localhost signed by it (openssl), trusts the CA for Mono
 # (cert-sync --user), and puts the certificate where Mono's HttpListener reads it for the port of
-# the HTTPS stand-in.
+# the HTTPS stand-in: .mono/httplistener in Mono's config folder (XDG_CONFIG_HOME, else ~/.config).
 #   bash stubs/certificados.sh [PORT]
 set -euo pipefail
 puerto=${1:-8734}
@@ -12,6 +12,8 @@ echo "subjectAltName=DNS:localhost" > extensiones
 openssl x509 -req -in localhost.csr -CA ca.pem -CAkey ca.key -CAcreateserial -days 365 \
   -extfile extensiones -out localhost.pem
 cert-sync --user ca.pem
-mkdir -p ~/.config/.mono/httplistener
-openssl x509 -in localhost.pem -outform DER -out ~/.config/.mono/httplistener/"$puerto".cer
-openssl rsa -in localhost.key -outform PVK -pvk-none -out ~/.config/.mono/httplistener/"$puerto".pvk
+carpeta=${XDG_CONFIG_HOME:-~/.config}/.mono/httplistener
+mkdir -p "$carpeta"
+openssl x509 -in localhost.pem -outform DER -out "$carpeta/$puerto.cer"
+openssl rsa -in localhost.key -outform PVK -pvk-none -out "$carpeta/$puerto.pvk"
+echo "$carpeta/$puerto.cer"
