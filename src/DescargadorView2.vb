@@ -186,13 +186,13 @@ Public Class DescargadorView2
 
                 Dim archivoPath = System.IO.Path.Combine(direccion, paqueteDescargaArchivo.Nombre)
                 Dim archivoPathComprimidoPath = archivoPath + ".7z"
-                Dim ficheroDestino = System.IO.File.Create(archivoPathComprimidoPath)
+                Using ficheroDestino = System.IO.File.Create(archivoPathComprimidoPath)
 
-                For Each parte In (From list In partes Where list.IDArchivo = archivo.ID
-                    Order By list.Orden, list.ID).ToList
-                    ficheroDestino.Write(parte.Bytes, 0, parte.Bytes.Length)
-                Next
-                ficheroDestino.Close()
+                    For Each parte In (From list In partes Where list.IDArchivo = archivo.ID
+                        Order By list.Orden, list.ID).ToList
+                        ficheroDestino.Write(parte.Bytes, 0, parte.Bytes.Length)
+                    Next
+                End Using
 
                 Dim archivoBackupPath As String = archivoPath + ".bak"
 
@@ -214,7 +214,9 @@ Public Class DescargadorView2
                    .CreateNoWindow = True
                }
 
-                System.Diagnostics.Process.Start(startInfo).WaitForExit()
+                Using proceso = System.Diagnostics.Process.Start(startInfo)
+                    proceso.WaitForExit()
+                End Using
 
                 Logear(String.Format("Archivo: {0} ({1}/{2}) - Verificando Existencia", paqueteDescargaArchivo.Nombre, cantidadArchivos, paqueteDescargaArchivos.Count))
                 If Not System.IO.File.Exists(archivoPath) Then
@@ -318,6 +320,7 @@ Public Class DescargadorView2
                     IO.File.Delete(file)
                 Catch ex As Exception
                     MessageBox.Show($"Error al recuperar archivo {file.Split("\").Last}, presiona OK para continuar con los otros archivos", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    Continue For
                 End Try
                 Logear(String.Format("Borrando archivo {0}", file.Split("\").Last))
                 IO.File.Delete(file)

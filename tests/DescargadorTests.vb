@@ -65,13 +65,23 @@ Public Class DescargadorTests
         Dim carpeta = Instalar(3, ServiciosStandIn.DIRECCION_ARCHIVOS)
         File.WriteAllText(Path.Combine(carpeta, "igual.txt"), "version 2")
         File.WriteAllText(Path.Combine(carpeta, "igual.txt.bak"), "version 1")
+        ' An immutable ocupado.txt, which not even root may replace, makes its recovery fail.
+        Dim ocupado = Path.Combine(carpeta, "ocupado.txt")
+        File.WriteAllText(ocupado, "ocupado version 2")
+        File.WriteAllText(ocupado & ".bak", "ocupado version 1")
+        Dim chattr = Process.Start("chattr", $"+i ""{ocupado}""")
+        chattr.WaitForExit()
+        Assert.Equal(0, chattr.ExitCode)
         Dim proceso = Ejecutar(carpeta)
 
         Pulsar("Yes")
+        Pulsar("OK")
         Terminar(proceso)
+        Process.Start("chattr", $"-i ""{ocupado}""").WaitForExit()
 
         Assert.Equal("version 1", File.ReadAllText(Path.Combine(carpeta, "igual.txt")))
-        Assert.Empty(Directory.GetFiles(carpeta, "*.bak"))
+        Assert.Equal({ocupado & ".bak"}, Directory.GetFiles(carpeta, "*.bak"))
+        Assert.Equal("ocupado version 1", File.ReadAllText(ocupado & ".bak"))
     End Sub
 
     <Fact>
