@@ -9,10 +9,10 @@ Public Class DescargadorView2
 
     End Sub
 
-    Private Sub Logear(pString As String)
-        Logger.Log(pString)
+    Private Sub Logear(pTexto As String)
+        Logger.Log(pTexto)
         tbLog.AppendText(vbCrLf)
-        tbLog.AppendText(pString)
+        tbLog.AppendText(pTexto)
 
         System.Windows.Forms.Application.DoEvents()
     End Sub
@@ -68,7 +68,7 @@ Public Class DescargadorView2
 
         Logear("Buscando paquete de descarga")
         Dim paquete As BackupStudioService2Reference.PaqueteDescarga
-        Dim paquetes As List(Of BackupStudioService2Reference.PaqueteDescargaArchivo)
+        Dim archivosPaquete As List(Of BackupStudioService2Reference.PaqueteDescargaArchivo)
         While True
             Try
                 paquete = cliente.ObtenerPaqueteDescargas(New ObtenerPaqueteDescargasSolicitud() With {
@@ -97,7 +97,7 @@ Public Class DescargadorView2
         Logear("Buscando archivos")
         While True
             Try
-                paquetes = cliente.ObtenerPaqueteDescargaArchivos(New ObtenerPaqueteDescargaArchivosSolicitud() With {
+                archivosPaquete = cliente.ObtenerPaqueteDescargaArchivos(New ObtenerPaqueteDescargaArchivosSolicitud() With {
                     .IDPaqueteDescargas = {paquete.ID}.ToList
                 }).PaqueteDescargaArchivos
 
@@ -122,7 +122,7 @@ Public Class DescargadorView2
 
         Dim paqueteDescargaArchivos As New List(Of BackupStudioService2Reference.PaqueteDescargaArchivo)
         'Buscar los archivos que hay que descargar
-        For Each paqueteDescargaArchivo In paquetes
+        For Each paqueteDescargaArchivo In archivosPaquete
             If ARCHIVOS_DESCARGADOR.Split(";").Contains(paqueteDescargaArchivo.Nombre) OrElse ARCHIVOS_7Z.Split(";").Contains(paqueteDescargaArchivo.Nombre) Then
                 Logear(String.Format("Archivo: {0} - No hace falta, continuando", paqueteDescargaArchivo.Nombre))
                 Continue For
@@ -185,11 +185,11 @@ Public Class DescargadorView2
                 Logear(String.Format("Archivo: {0} ({1}/{2}) - Creando Archivo Comprimido", paqueteDescargaArchivo.Nombre, cantidadArchivos, paqueteDescargaArchivos.Count))
 
                 Dim archivoPath = System.IO.Path.Combine(direccion, paqueteDescargaArchivo.Nombre)
-                Dim archivoPathComprimidoPath = archivoPath + ".7z"
-                Using ficheroDestino = System.IO.File.Create(archivoPathComprimidoPath)
+                Dim archivoComprimidoPath = archivoPath + ".7z"
+                Using ficheroDestino = System.IO.File.Create(archivoComprimidoPath)
 
-                    For Each parte In (From list In partes Where list.IDArchivo = archivo.ID
-                        Order By list.Orden, list.ID).ToList
+                    For Each parte In (From parteArchivo In partes Where parteArchivo.IDArchivo = archivo.ID
+                        Order By parteArchivo.Orden, parteArchivo.ID).ToList
                         ficheroDestino.Write(parte.Bytes, 0, parte.Bytes.Length)
                     Next
                 End Using
@@ -209,7 +209,7 @@ Public Class DescargadorView2
 
                 Dim startInfo As New ProcessStartInfo() With {
                    .FileName = System.IO.Path.Combine(Application.StartupPath, "7z.exe"),
-                   .Arguments = $"e ""{archivoPathComprimidoPath}"" -o""{direccion}"" -aoa",
+                   .Arguments = $"e ""{archivoComprimidoPath}"" -o""{direccion}"" -aoa",
                    .UseShellExecute = False,
                    .CreateNoWindow = True
                }
@@ -232,7 +232,7 @@ Public Class DescargadorView2
                 If Utilidades.CalcularMD5Checksum(archivoPath) = paqueteDescargaArchivo.Checksum Then
                     Logear(String.Format("Archivo: {0} ({1}/{2}) - Checksum Coincide", paqueteDescargaArchivo.Nombre, cantidadArchivos, paqueteDescargaArchivos.Count))
                     Logear(String.Format("Archivo: {0} ({1}/{2}) - Borrando Archivo Comprimido", paqueteDescargaArchivo.Nombre, cantidadArchivos, paqueteDescargaArchivos.Count))
-                    System.IO.File.Delete(archivoPathComprimidoPath)
+                    System.IO.File.Delete(archivoComprimidoPath)
                 Else
                     Logear(String.Format("Archivo: {0} ({1}/{2}) - Checksum No Coincide", paqueteDescargaArchivo.Nombre, cantidadArchivos, paqueteDescargaArchivos.Count))
                     MessageBox.Show($"Checksum del archivo {paqueteDescargaArchivo.Nombre} no coincide. Al cerrar el cuadro se van a recuperar los archivos backup.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -257,21 +257,20 @@ Public Class DescargadorView2
         System.Threading.Thread.Sleep(2000)
 
         If paquete.Tipo = PaqueteDescarga.TipoPaquete.VersionActualizador Then
-            Dim startInfo = System.IO.Path.Combine(direccion, "BackupStudioFormsCliente.exe")
+            Dim ejecutablePath = System.IO.Path.Combine(direccion, "BackupStudioFormsCliente.exe")
 
-            If System.IO.File.Exists(startInfo) Then
-                System.Diagnostics.Process.Start(startInfo)
+            If System.IO.File.Exists(ejecutablePath) Then
+                System.Diagnostics.Process.Start(ejecutablePath)
             End If
         ElseIf paquete.Tipo = PaqueteDescarga.TipoPaquete.VersionBackupStudio Then
-            Dim startInfo = System.IO.Path.Combine(direccion, "BackupStudioForms.exe")
+            Dim ejecutablePath = System.IO.Path.Combine(direccion, "BackupStudioForms.exe")
 
-            If System.IO.File.Exists(startInfo) Then
-                System.Diagnostics.Process.Start(startInfo)
+            If System.IO.File.Exists(ejecutablePath) Then
+                System.Diagnostics.Process.Start(ejecutablePath)
             End If
         End If
 
         Application.Exit()
-        Exit Sub
     End Sub
 
     Private Shared Function EstaDentroDeDireccion(pDireccion As String, pRuta As String) As Boolean
@@ -311,12 +310,12 @@ Public Class DescargadorView2
                 Try
 
                     Logear(String.Format("Recuperando archivo {0}", file.Split("\").Last))
-                    Dim fileBackup As String = file.Replace(".bak", "")
-                    If IO.File.Exists(fileBackup) Then
-                        IO.File.Delete(fileBackup)
+                    Dim fileOriginal As String = file.Replace(".bak", "")
+                    If IO.File.Exists(fileOriginal) Then
+                        IO.File.Delete(fileOriginal)
                     End If
 
-                    IO.File.Copy(file, fileBackup)
+                    IO.File.Copy(file, fileOriginal)
                     IO.File.Delete(file)
                 Catch ex As Exception
                     MessageBox.Show($"Error al recuperar archivo {file.Split("\").Last}, presiona OK para continuar con los otros archivos", "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
