@@ -1,11 +1,8 @@
-Imports DraveTia.BackupStudioService2Reference
 Imports DraveTia.HorizonUtilidadesServiceReference
 Imports System.ServiceModel
-Imports System.ServiceModel.Description
 Imports System.ServiceModel.Channels
 Imports System.Net
 Imports System.Text
-Imports System.Timers
 ''' <summary>
 ''' Each public method builds its own client and scope, so headers and timeouts set for one call
 ''' never reach another.
@@ -16,17 +13,14 @@ Public Class UtilidadesServiceClientProxy
         ' of being read.
         Dim lBinding As New BasicHttpsBinding() With {.MaxReceivedMessageSize = 655360}
         Dim lEndPoint As New EndpointAddress(My.Settings.DireccionServicioUtilidades)
-        Dim lClient As New HorizonUtilidadesServiceClient(lBinding, lEndPoint)
-        Return lClient
+        Return New HorizonUtilidadesServiceClient(lBinding, lEndPoint)
     End Function
     Private Shared Sub AgregarRequestHeaders()
         Dim lMessageProperty As New HttpRequestMessageProperty
-        Dim lVersion = "1.0.0.0"
-        lMessageProperty.Headers.Add("Version", lVersion)
+        lMessageProperty.Headers.Add("Version", "1.0.0.0")
         ' Base64 keeps the header value in ASCII whatever the text.
         Dim lEmpresaBase64 = Convert.ToBase64String(Encoding.UTF8.GetBytes("Actualizador"))
-        Dim lLogin = "actualizador"
-        Dim lLoginBase64 = Convert.ToBase64String(Encoding.UTF8.GetBytes(lLogin))
+        Dim lLoginBase64 = Convert.ToBase64String(Encoding.UTF8.GetBytes("actualizador"))
         lMessageProperty.Headers.Add("Empresa", lEmpresaBase64)
         lMessageProperty.Headers.Add("Login", lLoginBase64)
         ' OperationContext.Current is set only inside an OperationContextScope, so this must run
